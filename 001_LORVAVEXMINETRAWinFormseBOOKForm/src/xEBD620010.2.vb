@@ -1,10 +1,7 @@
 Partial Public Class xEBD620010
     Inherits eBookGeneralRibbonForm
 
-    'Identificador del planificador de actividades
-    Public Property ScheduleId As Integer
-
-    Private Sub xEBD620010_Load(sender As Object, e As EventArgs)
+    Private Sub xEBD620010_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             FormNameBarStaticItem.Caption = MyBase.Name
             ' The editors are created on a pool thread and then dropped, so only the loading cost
@@ -25,7 +22,7 @@ Partial Public Class xEBD620010
         End Try
     End Sub
 
-    Private Sub xEBD620010_Activated(sender As Object, e As EventArgs)
+    Private Sub xEBD620010_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Activated fires each time the form regains focus, so bStart limits loading to the first
         ' activation. It is cleared before the Try, so a failed load is not retried on later
         ' activations.

@@ -42,9 +42,9 @@ Partial Public Class xEBD620010
             ' SelectedIndex is compared with eDateType values, so the combo items must stay in
             ' the same order as that enum. Any other index leaves both groups hidden.
             Select Case xComboBoxEdit.SelectedIndex
-                Case CLS_eSchedulesConfig_Info.eDateType.Intervalo
+                Case CLS_eSchedulesConfig_Info.eDateType.INTERVAL
                     xIntervalLayoutControlGroup.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-                Case CLS_eSchedulesConfig_Info.eDateType.Libro
+                Case CLS_eSchedulesConfig_Info.eDateType.BOOKFIELD
                     xBookLayoutControlGroup.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             End Select
 
@@ -218,7 +218,7 @@ Partial Public Class xEBD620010
 
                 ' Book, field and Id are required only when the start date comes from a book;
                 ' the Intervalo type needs nothing here.
-                If StartDateTypeComboBoxEdit.SelectedIndex = eDateType.Libro Then
+                If StartDateTypeComboBoxEdit.SelectedIndex = eDateType.BOOKFIELD Then
                     If StartDateBookNameLookUpEdit.EditValue Is Nothing OrElse String.IsNullOrWhiteSpace(StartDateBookNameLookUpEdit.EditValue.ToString) Then
                         StartDateBookNameLookUpEdit.Focus()
                         Throw New Exception("El campo [Book] es obligatorio para obtener la fecha inicial.")
@@ -235,7 +235,7 @@ Partial Public Class xEBD620010
                     End If
                 End If
 
-                If EndDateTypeComboBoxEdit.SelectedIndex = eDateType.Libro Then
+                If EndDateTypeComboBoxEdit.SelectedIndex = eDateType.BOOKFIELD Then
                     If EndDateBookNameLookUpEdit.EditValue Is Nothing OrElse String.IsNullOrWhiteSpace(EndDateBookNameLookUpEdit.EditValue.ToString) Then
                         EndDateBookNameLookUpEdit.Focus()
                         Throw New Exception("El campo [Book] es obligatorio para obtener la fecha final.")

@@ -370,7 +370,7 @@ Partial Class xEBD620010
         Me.AptFilterButtonEdit.Location = New System.Drawing.Point(289, 28)
         Me.AptFilterButtonEdit.MenuManager = Me.RibbonControl
         Me.AptFilterButtonEdit.Name = "AptFilterButtonEdit"
-        Me.AptFilterButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.AptFilterButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
         Me.AptFilterButtonEdit.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
         Me.AptFilterButtonEdit.Size = New System.Drawing.Size(162, 20)
         Me.AptFilterButtonEdit.StyleController = Me.AptLayoutControl
@@ -413,14 +413,14 @@ Partial Class xEBD620010
         Me.LblFieldNameGridColumn.VisibleIndex = 1
         'LblFieldNameRepositoryItemLookUpEdit
         Me.LblFieldNameRepositoryItemLookUpEdit.AutoHeight = False
-        Me.LblFieldNameRepositoryItemLookUpEdit.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.LblFieldNameRepositoryItemLookUpEdit.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
         Me.LblFieldNameRepositoryItemLookUpEdit.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("FieldName", "FieldName"), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Description", "Description")})
         Me.LblFieldNameRepositoryItemLookUpEdit.Name = "LblFieldNameRepositoryItemLookUpEdit"
         'AptBookNameLookUpEdit
         Me.AptBookNameLookUpEdit.Location = New System.Drawing.Point(39, 28)
         Me.AptBookNameLookUpEdit.MenuManager = Me.RibbonControl
         Me.AptBookNameLookUpEdit.Name = "AptBookNameLookUpEdit"
-        Me.AptBookNameLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.AptBookNameLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
         Me.AptBookNameLookUpEdit.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("cve_bloq", "BookId"), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("des_bloq", "BookName")})
         Me.AptBookNameLookUpEdit.Size = New System.Drawing.Size(212, 20)
         Me.AptBookNameLookUpEdit.StyleController = Me.AptLayoutControl
@@ -463,13 +463,13 @@ Partial Class xEBD620010
         Me.AptFieldNameGridColumn.VisibleIndex = 1
         'AptFieldNameRepositoryItemLookUpEdit
         Me.AptFieldNameRepositoryItemLookUpEdit.AutoHeight = False
-        Me.AptFieldNameRepositoryItemLookUpEdit.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.AptFieldNameRepositoryItemLookUpEdit.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
         Me.AptFieldNameRepositoryItemLookUpEdit.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("FieldName", "FieldName"), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Description", "Description")})
         Me.AptFieldNameRepositoryItemLookUpEdit.Name = "AptFieldNameRepositoryItemLookUpEdit"
         'StaBookNameLookUpEdit
         Me.StaBookNameLookUpEdit.Location = New System.Drawing.Point(39, 28)
         Me.StaBookNameLookUpEdit.Name = "StaBookNameLookUpEdit"
-        Me.StaBookNameLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.StaBookNameLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
         Me.StaBookNameLookUpEdit.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("cve_bloq", "BookId"), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("des_bloq", "BookName")})
         Me.StaBookNameLookUpEdit.Size = New System.Drawing.Size(212, 20)
         Me.StaBookNameLookUpEdit.StyleController = Me.AptLayoutControl
@@ -511,13 +511,13 @@ Partial Class xEBD620010
         Me.StaFieldNameGridColumn.VisibleIndex = 1
         'StaFieldNameRepositoryItemLookUpEdit
         Me.StaFieldNameRepositoryItemLookUpEdit.AutoHeight = False
-        Me.StaFieldNameRepositoryItemLookUpEdit.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.StaFieldNameRepositoryItemLookUpEdit.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
         Me.StaFieldNameRepositoryItemLookUpEdit.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("FieldName", "FieldName"), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Description", "Description")})
         Me.StaFieldNameRepositoryItemLookUpEdit.Name = "StaFieldNameRepositoryItemLookUpEdit"
         'LblBookNameLookUpEdit
         Me.LblBookNameLookUpEdit.Location = New System.Drawing.Point(39, 28)
         Me.LblBookNameLookUpEdit.Name = "LblBookNameLookUpEdit"
-        Me.LblBookNameLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.LblBookNameLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
         Me.LblBookNameLookUpEdit.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("cve_bloq", "BookId"), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("des_bloq", "BookName")})
         Me.LblBookNameLookUpEdit.Size = New System.Drawing.Size(212, 20)
         Me.LblBookNameLookUpEdit.StyleController = Me.AptLayoutControl
@@ -702,14 +702,14 @@ Partial Class xEBD620010
         Me.ResStaFieldNameGridColumn.VisibleIndex = 1
         'ResStaFieldNameRepositoryItemLookUpEdit
         Me.ResStaFieldNameRepositoryItemLookUpEdit.AutoHeight = False
-        Me.ResStaFieldNameRepositoryItemLookUpEdit.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.ResStaFieldNameRepositoryItemLookUpEdit.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
         Me.ResStaFieldNameRepositoryItemLookUpEdit.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("FieldName", "FieldName"), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Description", "Description")})
         Me.ResStaFieldNameRepositoryItemLookUpEdit.Name = "ResStaFieldNameRepositoryItemLookUpEdit"
         'ResFilterButtonEdit
         Me.ResFilterButtonEdit.Location = New System.Drawing.Point(286, 28)
         Me.ResFilterButtonEdit.MenuManager = Me.RibbonControl
         Me.ResFilterButtonEdit.Name = "ResFilterButtonEdit"
-        Me.ResFilterButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.ResFilterButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
         Me.ResFilterButtonEdit.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
         Me.ResFilterButtonEdit.Size = New System.Drawing.Size(165, 20)
         Me.ResFilterButtonEdit.StyleController = Me.LayoutControl3
@@ -751,13 +751,13 @@ Partial Class xEBD620010
         Me.ResFieldNameGridColumn.VisibleIndex = 1
         'ResFieldNameRepositoryItemLookUpEdit
         Me.ResFieldNameRepositoryItemLookUpEdit.AutoHeight = False
-        Me.ResFieldNameRepositoryItemLookUpEdit.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.ResFieldNameRepositoryItemLookUpEdit.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
         Me.ResFieldNameRepositoryItemLookUpEdit.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("FieldName", "FieldName"), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Description", "Description")})
         Me.ResFieldNameRepositoryItemLookUpEdit.Name = "ResFieldNameRepositoryItemLookUpEdit"
         'ResBookNameLookUpEdit
         Me.ResBookNameLookUpEdit.Location = New System.Drawing.Point(36, 28)
         Me.ResBookNameLookUpEdit.Name = "ResBookNameLookUpEdit"
-        Me.ResBookNameLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.ResBookNameLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
         Me.ResBookNameLookUpEdit.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("cve_bloq", "BookId"), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("des_bloq", "BookName")})
         Me.ResBookNameLookUpEdit.Size = New System.Drawing.Size(215, 20)
         Me.ResBookNameLookUpEdit.StyleController = Me.LayoutControl3
@@ -765,7 +765,7 @@ Partial Class xEBD620010
         'ResStaBookNameLookUpEdit
         Me.ResStaBookNameLookUpEdit.Location = New System.Drawing.Point(36, 28)
         Me.ResStaBookNameLookUpEdit.Name = "ResStaBookNameLookUpEdit"
-        Me.ResStaBookNameLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.ResStaBookNameLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.DropDown), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
         Me.ResStaBookNameLookUpEdit.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("cve_bloq", "BookId"), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("des_bloq", "BookName")})
         Me.ResStaBookNameLookUpEdit.Size = New System.Drawing.Size(215, 20)
         Me.ResStaBookNameLookUpEdit.StyleController = Me.LayoutControl3
