@@ -76,12 +76,6 @@ Namespace XtraWizard
             AddHandler xBack.Click, Sub() MovePage(Direction.Backward)
         End Sub
 
-        Public ReadOnly Property SelectedPage As BaseWizardPage
-            Get
-                Return xPage
-            End Get
-        End Property
-
         Private Function Shown() As List(Of BaseWizardPage)
             Return Pages.Where(Function(x) x.Visible).ToList()
         End Function
