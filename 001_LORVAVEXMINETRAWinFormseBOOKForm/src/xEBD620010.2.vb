@@ -31,7 +31,7 @@ Partial Public Class xEBD620010
             Try
                 'Carga los controles del formulario
                 Me.CargarDatos()
-                Me.SetControlsValues()
+                If SchedulesConfigInfo IsNot Nothing Then Me.SetControlsValues()
             Catch objException As Exception
                 MessageBox.Show(String.Format("xEBD620010_Activated: {0}", objException.Message), "Información", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End Try
