@@ -128,6 +128,15 @@ Namespace XtraScheduler
         Public Sub New()
             DoubleBuffered = True
             ResizeRedraw = True
+            AddHandler DataBindings.CollectionChanged, AddressOf FollowBinding
+        End Sub
+
+        ''' <summary>A bound property follows its data source when the source's property is set through its
+        ''' descriptor, as a property grid does (Mono's Binding does not listen for that itself).</summary>
+        Private Sub FollowBinding(sender As Object, e As CollectionChangeEventArgs)
+            Dim xBinding As Binding = TryCast(e.Element, Binding)
+            If e.Action <> CollectionChangeAction.Add OrElse xBinding Is Nothing Then Exit Sub
+            TypeDescriptor.GetProperties(xBinding.DataSource)(xBinding.BindingMemberInfo.BindingField).AddValueChanged(xBinding.DataSource, Sub() xBinding.ReadValue())
         End Sub
 
         Public Property DataStorage As SchedulerDataStorage
