@@ -34,11 +34,6 @@ Namespace Utils
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
 
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            RaiseEvent Changed(Me, EventArgs.Empty)
-        End Sub
-
     End Class
 
     ''' <summary>The images of an ImageCollection as stored in a form's resources; the stand-in keeps none.</summary>
