@@ -52,6 +52,11 @@ Public Class WizardTests
         w.NameTextEdit.Text = "Nueva agenda"
         WizardRun.Press(w.WizardControl1, NextPage)
         w.AptBookNameLookUpEdit.EditValue = "Actividades"
+        MapActivities(w)
+    End Sub
+
+    ''' <summary>Maps the four fields the Activities page requires, through the grid's in-place editor.</summary>
+    Private Shared Sub MapActivities(w As xEBD620010)
         For Each xMapping In {("AppointmentId", "NUM_DOC"), ("Start", "Inicio"), ("End", "Fin"), ("Subject", "Asunto")}
             EditMapping(w.AptGridControl, xMapping.Item1).EditValue = xMapping.Item2
         Next
@@ -201,9 +206,7 @@ Public Class WizardTests
                 WizardRun.Press(w.WizardControl1, NextPage)
                 w.AptBookNameLookUpEdit.EditValue = "Actividades"
                 WizardRun.Press(w.WizardControl1, NextPage)
-                For Each xMapping In {("AppointmentId", "NUM_DOC"), ("Start", "Inicio"), ("End", "Fin"), ("Subject", "Asunto")}
-                    EditMapping(w.AptGridControl, xMapping.Item1).EditValue = xMapping.Item2
-                Next
+                MapActivities(w)
                 w.TabbedControlGroup1.SelectedTabPage = w.LayoutControlGroup13
                 w.StaBookNameLookUpEdit.EditValue = "Estatus"
                 EditMapping(w.StaGridControl, "Id").EditValue = "NUM_DOC"
