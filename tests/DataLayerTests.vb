@@ -67,17 +67,22 @@ Public Class DataLayerTests
     End Sub
 
     <Fact>
-    Public Sub Save_InRolledBackTransaction_LeavesNothing()
+    Public Sub Save_InRolledBackTransaction_LeavesNothing_ThenSavesAgainUnderItsId()
         Using xDb As New TestDatabase
             Dim xInfo As CLS_eSchedulesConfig_Info = NewConfig(1, 0)
             SqlHelper.CHKConnections = New CLS_CHKConnections
             SqlHelper.CHKConnections.StartConnectionsAndTransactions()
-            Dim xId As Integer = Bal.Save(xInfo)
-            Assert.Equal(xId, Bal.GetId(xInfo.Code))
+            xInfo.Id = Bal.Save(xInfo)
+            Assert.Equal(xInfo.Id, Bal.GetId(xInfo.Code))
             SqlHelper.CHKConnections.CloseWithRollBack()
 
-            Assert.Null(Bal.GetEntityObject(xId))
+            Assert.Null(Bal.GetEntityObject(xInfo.Id))
             Assert.Equal(0, Bal.GetId(xInfo.Code))
+
+            ' The wizard keeps the Id of the rolled-back insert; its next Finish saves the same object again.
+            Dim xId As Integer = xInfo.Id
+            Assert.Equal(xId, Bal.Save(xInfo))
+            AssertSameValues(xInfo, Bal.GetEntityObject(xId))
         End Using
     End Sub
 

@@ -86,22 +86,23 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBOOK.BusinessLayer.InternalBoo
         End Function
 
         ''' <summary>
-        ''' Inserts the configuration when its Id is 0 or less, updates it otherwise, and returns
-        ''' its Id. It runs in the transaction of SqlHelper.CHKConnections when one is open.
+        ''' Updates the configuration when its Id is above 0 and a row holds it; inserts it otherwise,
+        ''' under that Id (an insert that a rollback undid) or a new one, and returns its Id. It runs
+        ''' in the transaction of SqlHelper.CHKConnections when one is open.
         ''' </summary>
         Public Function Save(info As CLS_eSchedulesConfig_Info) As Integer
             Dim xNames As String() = Columns.Select(Function(x) x.Name).ToArray()
-            Dim xValues As Object() = Columns.Select(Function(x) x.Get(info)).ToArray()
+            ' The last value, @p{xNames.Length}, is the Id; Nothing lets the insert give a new one.
+            Dim xValues As Object() = Columns.Select(Function(x) x.Get(info)).Append(If(info.Id > 0, CObj(info.Id), Nothing)).ToArray()
 
-            If info.Id <= 0 Then
-                Return CInt(SqlHelper.ExecuteScalar(String.Format("INSERT INTO SchedulesConfig ({0}) VALUES ({1}); SELECT last_insert_rowid();",
-                                                                  String.Join(", ", xNames), String.Join(", ", xNames.Select(Function(x, i) "@p" & i))), xValues))
+            If info.Id > 0 AndAlso SqlHelper.ExecuteNonQuery(String.Format("UPDATE SchedulesConfig SET {0} WHERE {1} = @p{2}",
+                                                                           String.Join(", ", xNames.Select(Function(x, i) x & " = @p" & i)), FieldName.Id, xNames.Length),
+                                                             xValues) > 0 Then
+                Return info.Id
             End If
 
-            SqlHelper.ExecuteNonQuery(String.Format("UPDATE SchedulesConfig SET {0} WHERE {1} = @p{2}",
-                                                    String.Join(", ", xNames.Select(Function(x, i) x & " = @p" & i)), FieldName.Id, xNames.Length),
-                                      xValues.Append(info.Id).ToArray())
-            Return info.Id
+            Return CInt(SqlHelper.ExecuteScalar(String.Format("INSERT INTO SchedulesConfig ({0}, {1}) VALUES ({2}); SELECT last_insert_rowid();",
+                                                              String.Join(", ", xNames), FieldName.Id, String.Join(", ", xValues.Select(Function(x, i) "@p" & i))), xValues))
         End Function
 
         Public Function GetStartDate(day As Date, info As CLS_StartDate_Info) As Date
