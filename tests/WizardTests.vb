@@ -162,7 +162,8 @@ Public Class WizardTests
                 xNext(Sub() w.StartDateBookNameLookUpEdit.EditValue = "Actividades")
                 xNext(Sub() w.StartDateFieldNameLookUpEdit.EditValue = "Inicio")
                 Assert.True(Shown(w.GeneralWizardPage))
-                xNext(Sub() w.StartDateIdSpinEdit.Value = 1)
+                ' Typed into the spin's box, as a user does, with no Enter.
+                xNext(Sub() WizardRun.Descendants(w.StartDateIdSpinEdit).OfType(Of TextBox)().Single().Text = "1")
                 Assert.True(Shown(w.AptWizardPage))
             End Sub)
         Assert.Equal({"El campo [Clave] es obligatorio.", "Ya existe una configuración con la clave [AGENDA].", "El campo [Nombre] es obligatorio.",

@@ -440,6 +440,11 @@ Namespace XtraEditors
             MyBase.New(New NumericUpDown With {.Minimum = Decimal.MinValue, .Maximum = Decimal.MaxValue}, New RepositoryItemSpinEdit)
             xSpin = DirectCast(Editor, NumericUpDown)
             AddHandler xSpin.ValueChanged, Sub() EditValue = xSpin.Value
+            ' Mono takes typed text into Value only on Enter; the editor takes a number as it is typed.
+            AddHandler xSpin.TextChanged, Sub()
+                                              Dim xTyped As Decimal
+                                              If Decimal.TryParse(xSpin.Text, xTyped) AndAlso xTyped >= xSpin.Minimum AndAlso xTyped <= xSpin.Maximum Then EditValue = xTyped
+                                          End Sub
         End Sub
 
         Public ReadOnly Property Properties As RepositoryItemSpinEdit
