@@ -1,4 +1,4 @@
--- Example data to try the wizard: three books with records, their header fields and filters.
+-- Example data to try the wizard: three books with records, their header fields and filters, and one saved configuration.
 INSERT INTO Books (cve_doc, des_bloq, TableName) VALUES
     (1, 'Actividades', 'Book_Actividades'),
     (2, 'Recursos', 'Book_Recursos'),
@@ -30,3 +30,10 @@ INSERT INTO TemplateFilters (FilterId, Template, FilterDescription, IsVariable) 
     (1, 1, 'Actividades abiertas', 0),
     (2, 1, 'Actividades por usuario', 1),
     (3, 2, 'Salas disponibles', 0);
+
+-- One saved configuration, Id 1 (xEBD620010.exe 1): the activities of each room, from 7 days ago to a month ahead.
+INSERT INTO SchedulesConfig (NUM_DOC, Code, Name, Description, AptFilterId, StartDateType, StartDateIntervalType, StartDateIntervalValue,
+    EndDateType, EndDateIntervalType, EndDateIntervalValue, AptDataSource, AptId, AptSubject, AptStart, AptEnd, AptResourceId,
+    ResDataSource, ResId, ResDisplayName) VALUES
+    (1, 'CAL01', 'Agenda de salas', 'Actividades de cada sala', 1, 0, 2, 7, 0, 4, 1, 'Actividades', 'NUM_DOC', 'Asunto', 'Inicio', 'Fin', 'Recurso',
+    'Recursos', 'NUM_DOC', 'Nombre');
