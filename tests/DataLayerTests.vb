@@ -59,6 +59,7 @@ Public Class DataLayerTests
             Dim xChanged As CLS_eSchedulesConfig_Info = NewConfig(2, xInfo.Id)
             Assert.Equal(xInfo.Id, Bal.Save(xChanged))
             AssertSameValues(xChanged, Bal.GetEntityObject(xInfo.Id))
+            Assert.Equal(xChanged.AptEndDateTimeOfDay, SqlHelper.ExecuteScalar("SELECT AptEndDateTimeOfDay FROM SchedulesConfig WHERE NUM_DOC = @p0", xInfo.Id))
 
             Assert.Null(Bal.GetEntityObject(xInfo.Id + 1))
             Assert.Equal(xInfo.Id, Bal.GetId(xChanged.Code))

@@ -83,7 +83,7 @@ Public Class CLS_eSchedulesConfig_Info
         Public Const Description As String = "Description"
         Public Const OutOfInterval As String = "OutOfInterval"
         Public Const AptStartDateTimeOfDay As String = "AptStartDateTimeOfDay"
-        Public Const AptEndDateTimeOfDay As String = "StartDateTimeOfDay"
+        Public Const AptEndDateTimeOfDay As String = "AptEndDateTimeOfDay"
         Public Const AptFilterId As String = "AptFilterId"
         Public Const ResFilterId As String = "ResFilterId"
         Public Const FlyoutHtmlText As String = "FlyoutHtmlText"

@@ -32,7 +32,7 @@ CREATE TABLE SchedulesConfig (
     Description            TEXT,
     OutOfInterval          INTEGER,
     AptStartDateTimeOfDay  TEXT,
-    StartDateTimeOfDay     TEXT,
+    AptEndDateTimeOfDay    TEXT,
     AptFilterId            INTEGER,
     ResFilterId            INTEGER,
     FlyoutHtmlText         TEXT,
