@@ -48,7 +48,8 @@ Public Class WizardTests
     ''' <summary>Fills what a new configuration needs on the General and Activities pages, on the Activities page.</summary>
     Private Shared Sub FillNew(w As xEBD620010)
         WizardRun.Press(w.WizardControl1, NextPage)
-        w.CodeTextEdit.Text = "NUEVA"
+        ' With a trailing space, as typed: the code is saved trimmed, as the General page checks it.
+        w.CodeTextEdit.Text = "NUEVA "
         w.NameTextEdit.Text = "Nueva agenda"
         WizardRun.Press(w.WizardControl1, NextPage)
         w.AptBookNameLookUpEdit.EditValue = "Actividades"

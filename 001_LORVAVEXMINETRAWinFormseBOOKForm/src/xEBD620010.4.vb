@@ -204,7 +204,7 @@ Partial Public Class xEBD620010
     Private Sub GetControlsValues()
         Try
             With SchedulesConfigInfo
-                .Code = CodeTextEdit.Text
+                .Code = CodeTextEdit.Text.Trim
                 .Name = NameTextEdit.Text
                 .Description = DescriptionTextEdit.Text
                 .OutOfInterval = OutOfIntervalCheckEdit.Checked
