@@ -32,8 +32,8 @@ INSERT INTO TemplateFilters (FilterId, Template, FilterDescription, IsVariable) 
     (3, 2, 'Salas disponibles', 0);
 
 -- One saved configuration, Id 1 (xEBD620010.exe 1): the activities of each room, from 7 days ago to a month ahead.
-INSERT INTO SchedulesConfig (NUM_DOC, Code, Name, Description, AptFilterId, StartDateType, StartDateIntervalType, StartDateIntervalValue,
-    EndDateType, EndDateIntervalType, EndDateIntervalValue, AptDataSource, AptId, AptSubject, AptStart, AptEnd, AptResourceId,
+INSERT INTO SchedulesConfig (NUM_DOC, Code, Name, Description, AptFilterId, StartDateType, StartDate, StartDateIntervalType, StartDateIntervalValue,
+    EndDateType, EndDate, EndDateIntervalType, EndDateIntervalValue, AptDataSource, AptId, AptSubject, AptStart, AptEnd, AptResourceId,
     ResDataSource, ResId, ResDisplayName) VALUES
-    (1, 'CAL01', 'Agenda de salas', 'Actividades de cada sala', 1, 0, 2, 7, 0, 4, 1, 'Actividades', 'NUM_DOC', 'Asunto', 'Inicio', 'Fin', 'Recurso',
+    (1, 'CAL01', 'Agenda de salas', 'Actividades de cada sala', 1, 0, '2026-12-16 00:00:00', 2, 7, 0, '2026-12-16 00:00:00', 4, 1, 'Actividades', 'NUM_DOC', 'Asunto', 'Inicio', 'Fin', 'Recurso',
     'Recursos', 'NUM_DOC', 'Nombre');
