@@ -379,8 +379,4 @@ Partial Public Class xEBD620010
         SchedulerDataStorage1.Resources.DataSource = dataTable
     End Sub
 
-    Partial Public Class SchedulerViewConfig
-        Public Property ActiveViewType As DevExpress.XtraScheduler.SchedulerViewType
-    End Class
-
 End Class

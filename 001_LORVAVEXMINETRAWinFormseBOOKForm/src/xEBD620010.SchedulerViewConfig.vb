@@ -14,8 +14,8 @@ Partial Public Class xEBD620010
     Inherits eBookGeneralRibbonForm
 
 #Region "Support Types"
-    Partial Public Class SchedulerViewConfig
-
+    Public Class SchedulerViewConfig
+        Public Property ActiveViewType As DevExpress.XtraScheduler.SchedulerViewType
         ''' <summary>
         ''' Unless assigned, this stays at the enum's default value rather than taking a
         ''' scheduler's current grouping.
