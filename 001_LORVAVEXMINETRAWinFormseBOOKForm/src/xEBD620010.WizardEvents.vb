@@ -76,13 +76,13 @@ Partial Public Class xEBD620010
             xIntervalLayoutControlItem.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             xIntervalValueLayoutControlItem.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 
-            ' Index 1 shows the date editor. Indexes 2 to 5 show the value editor, captioned
+            ' A specific date shows the date editor. Days to years show the value editor, captioned
             ' with the description of the eIntervalType that has the same number, so the combo
             ' order must match that enum. Any other index hides both editors.
             Select Case xComboBoxEdit.SelectedIndex
-                Case 1
+                Case CLS_eSchedulesConfig_Info.eIntervalType.SPECIFIC_DATE
                     xIntervalLayoutControlItem.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-                Case 2 To 5
+                Case CLS_eSchedulesConfig_Info.eIntervalType.DAYS To CLS_eSchedulesConfig_Info.eIntervalType.YEARS
                     Dim xIntervalType As CLS_eSchedulesConfig_Info.eIntervalType = xComboBoxEdit.SelectedIndex
                     xIntervalValueLayoutControlItem.Text = Funciones.GetEnumDescription(xIntervalType)
                     xIntervalValueLayoutControlItem.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
