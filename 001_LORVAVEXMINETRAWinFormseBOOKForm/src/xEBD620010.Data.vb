@@ -108,21 +108,21 @@ Partial Public Class xEBD620010
                 DescriptionTextEdit.Text = .Description
                 OutOfIntervalCheckEdit.Checked = .OutOfInterval
 
-                Dim ani As BusinessLayer.InternalBooks.CLS_TemplateFilters = Nothing
+                Dim xTemplateFilter As BusinessLayer.InternalBooks.CLS_TemplateFilters = Nothing
 
                 If .AppointmentFilterId > 0 Then
-                    ani = New BusinessLayer.InternalBooks.CLS_TemplateFilters(.AppointmentFilterId)
-                    If ani IsNot Nothing AndAlso ani.FilterId > 0 Then
-                        AptFilterButtonEdit.Tag = ani.FilterId
-                        AptFilterButtonEdit.Text = ani.FilterDescription
+                    xTemplateFilter = New BusinessLayer.InternalBooks.CLS_TemplateFilters(.AppointmentFilterId)
+                    If xTemplateFilter IsNot Nothing AndAlso xTemplateFilter.FilterId > 0 Then
+                        AptFilterButtonEdit.Tag = xTemplateFilter.FilterId
+                        AptFilterButtonEdit.Text = xTemplateFilter.FilterDescription
                     End If
                 End If
 
                 If .ResourceFilterId > 0 Then
-                    ani = New BusinessLayer.InternalBooks.CLS_TemplateFilters(.ResourceFilterId)
-                    If ani IsNot Nothing AndAlso ani.FilterId > 0 Then
-                        ResFilterButtonEdit.Tag = ani.FilterId
-                        ResFilterButtonEdit.Text = ani.FilterDescription
+                    xTemplateFilter = New BusinessLayer.InternalBooks.CLS_TemplateFilters(.ResourceFilterId)
+                    If xTemplateFilter IsNot Nothing AndAlso xTemplateFilter.FilterId > 0 Then
+                        ResFilterButtonEdit.Tag = xTemplateFilter.FilterId
+                        ResFilterButtonEdit.Text = xTemplateFilter.FilterDescription
                     End If
                 End If
 

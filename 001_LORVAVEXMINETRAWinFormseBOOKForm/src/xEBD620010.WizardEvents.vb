@@ -103,7 +103,6 @@ Partial Public Class xEBD620010
         Try
             Dim xBookNameLookUpEdit As DevExpress.XtraEditors.LookUpEdit = sender
             Dim xFields As New CLS_Template_Field_Collection
-            Dim xDataRowView As DataRowView = xBookNameLookUpEdit.GetSelectedDataRow
 
             Dim xCveDoc As Integer = 0
 
@@ -128,19 +127,17 @@ Partial Public Class xEBD620010
             xBookNameLookUpEdit.Tag = xCveDoc
 
             If xCveDoc > 0 Then
-                Dim yFields As CLS_Template_Field_Collection = CLS_Template_Field_Collection.getTemplateFields(xCveDoc, "E")
-
                 ' Of the fixed fields, only these five are offered, and they are listed before
                 ' the book's own fields.
-                For Each oDoc As CLS_Template_Fields In BookBal.GetFixedFields("E")
-                    Select Case oDoc.FieldName
+                For Each xField As CLS_Template_Fields In BookBal.GetFixedFields("E")
+                    Select Case xField.FieldName
                         Case "NUM_DOC", "FHA_ALTA", "FHA_CAMBIO", "USUARIO", "ULTIMOUSR"
-                            xFields.Add(oDoc)
+                            xFields.Add(xField)
                     End Select
                 Next
 
-                For Each oResults As CLS_Template_Fields In yFields
-                    xFields.Add(oResults)
+                For Each xField As CLS_Template_Fields In CLS_Template_Field_Collection.getTemplateFields(xCveDoc, "E")
+                    xFields.Add(xField)
                 Next
 
             End If
@@ -468,7 +465,7 @@ Partial Public Class xEBD620010
         CtrL_Processes1.Edit()
     End Sub
 
-    Private Sub bBorrareButtonSimpleButton_Click(sender As Object, e As EventArgs) Handles bBorrareSimpleButton.Click
+    Private Sub bBorrareSimpleButton_Click(sender As Object, e As EventArgs) Handles bBorrareSimpleButton.Click
         CtrL_Processes1.Delete()
     End Sub
 #End Region

@@ -336,7 +336,7 @@ Namespace XtraEditors
         End Sub
 
         ''' <summary>The row (a DataRowView, or the list's object) whose value is EditValue.</summary>
-        Public Function GetSelectedDataRow() As Object
+        Private Function GetSelectedDataRow() As Object
             Return xRows.FirstOrDefault(Function(x) Equals(RepositoryItemLookUpEdit.GetMember(x, Properties.ValueMember), EditValue))
         End Function
 
