@@ -332,7 +332,6 @@ Partial Public Class xEBD620010
                     xSchedulerConfigInfo.Views = SchedulerControl1.Views
                     xSchedulerConfigInfo.ActiveViewType = SchedulerControl1.ActiveViewType
                     xSchedulerConfigInfo.GroupType = SchedulerControl1.GroupType
-                    xSchedulerConfigInfo.OptionsView = SchedulerControl1.OptionsView
 
                     'Recupera las propiedades básicas del scheduler
                     xSchedulerConfigInfo.OptionsView = SchedulerControl1.OptionsView
